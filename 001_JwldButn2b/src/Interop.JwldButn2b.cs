@@ -1,0 +1,556 @@
+namespace JwldButn2b
+{
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+    using System.Security.Permissions;
+    using System;
+    using System.Collections;
+
+    [ClassInterface(ClassInterfaceType.None)]
+    public sealed class __JeweledButton_SinkHelper : __JeweledButton
+    {
+        public __JeweledButton_MouseOutEventHandler m_MouseOutDelegate;
+        public __JeweledButton_MouseInEventHandler m_MouseInDelegate;
+        public __JeweledButton_MouseUpEventHandler m_MouseUpDelegate;
+        public __JeweledButton_MouseMoveEventHandler m_MouseMoveDelegate;
+        public __JeweledButton_MouseDownEventHandler m_MouseDownDelegate;
+        public __JeweledButton_KeyUpEventHandler m_KeyUpDelegate;
+        public __JeweledButton_KeyPressEventHandler m_KeyPressDelegate;
+        public __JeweledButton_KeyDownEventHandler m_KeyDownDelegate;
+        public __JeweledButton_ClickEventHandler m_ClickDelegate;
+        public int m_dwCookie;
+        
+        public void MouseOut(ref short d) => 
+            this.m_MouseOutDelegate?.Invoke(ref d);
+
+        public void MouseIn(ref short d) => 
+            this.m_MouseInDelegate?.Invoke(ref d);
+
+        public void MouseUp(ref short d, ref short e, ref float f, ref float g) => 
+            this.m_MouseUpDelegate?.Invoke(ref d, ref e, ref f, ref g);
+
+        public void MouseMove(ref short d, ref short e, ref float f, ref float g) => 
+            this.m_MouseMoveDelegate?.Invoke(ref d, ref e, ref f, ref g);
+
+        public void MouseDown(ref short d, ref short e, ref float f, ref float g) => 
+            this.m_MouseDownDelegate?.Invoke(ref d, ref e, ref f, ref g);
+
+        public void KeyUp(ref short d, ref short e)
+        {
+            this.m_KeyUpDelegate?.Invoke(ref d, ref e);
+        }
+
+        public void KeyPress(ref short d)
+        {
+            this.m_KeyPressDelegate?.Invoke(ref d);
+        }
+
+        public void KeyDown(ref short d, ref short e)
+        {
+            this.m_KeyDownDelegate?.Invoke(ref d, ref e);
+        }
+
+        public void Click()
+        {
+            this.m_ClickDelegate?.Invoke();
+        }
+
+        internal __JeweledButton_SinkHelper()
+        {
+            this.m_dwCookie = 0;
+            this.m_MouseOutDelegate = null;
+            this.m_MouseInDelegate = null;
+            this.m_MouseUpDelegate = null;
+            this.m_MouseMoveDelegate = null;
+            this.m_MouseDownDelegate = null;
+            this.m_KeyUpDelegate = null;
+            this.m_KeyPressDelegate = null;
+            this.m_KeyDownDelegate = null;
+            this.m_ClickDelegate = null;
+        }
+    }
+    
+    internal sealed class __JeweledButton_EventProvider : __JeweledButton_Event, IDisposable
+    {
+        // Fields
+        private UCOMIConnectionPointContainer m_ConnectionPointContainer;
+        private ArrayList m_aEventSinkHelpers;
+        private UCOMIConnectionPoint m_ConnectionPoint;
+        
+        // Methods
+        private void Init()
+        {
+            UCOMIConnectionPoint ppCP;
+            Guid riid = new Guid(new byte[] { 0x77, 0x66, 0x98, 0x73, 0x4f, 0x99, 0xb3, 0x44, 0xbf, 0xde, 7, 0xb9, 15, 0xf3, 0x88, 0xee });
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out ppCP);
+            this.m_ConnectionPoint = (UCOMIConnectionPoint)ppCP;
+            this.m_aEventSinkHelpers = new ArrayList();
+        }
+        
+        public void add_MouseOut(__JeweledButton_MouseOutEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_MouseOutDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_MouseOut(__JeweledButton_MouseOutEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_MouseOutDelegate != null) && helper.m_MouseOutDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public void add_MouseIn(__JeweledButton_MouseInEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_MouseInDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_MouseIn(__JeweledButton_MouseInEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_MouseInDelegate != null) && helper.m_MouseInDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public void add_MouseUp(__JeweledButton_MouseUpEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_MouseUpDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_MouseUp(__JeweledButton_MouseUpEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_MouseUpDelegate != null) && helper.m_MouseUpDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public void add_MouseMove(__JeweledButton_MouseMoveEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_MouseMoveDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_MouseMove(__JeweledButton_MouseMoveEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_MouseMoveDelegate != null) && helper.m_MouseMoveDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public void add_MouseDown(__JeweledButton_MouseDownEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_MouseDownDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_MouseDown(__JeweledButton_MouseDownEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_MouseDownDelegate != null) && helper.m_MouseDownDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public void add_KeyUp(__JeweledButton_KeyUpEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_KeyUpDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_KeyUp(__JeweledButton_KeyUpEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_KeyUpDelegate != null) && helper.m_KeyUpDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public void add_KeyPress(__JeweledButton_KeyPressEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_KeyPressDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_KeyPress(__JeweledButton_KeyPressEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_KeyPressDelegate != null) && helper.m_KeyPressDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public void add_KeyDown(__JeweledButton_KeyDownEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_KeyDownDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_KeyDown(__JeweledButton_KeyDownEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_KeyDownDelegate != null) && helper.m_KeyDownDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public void add_Click(__JeweledButton_ClickEventHandler d)
+        {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint == null)
+                {
+                    this.Init();
+                }
+                __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
+                int cookie = 0;
+                this.m_ConnectionPoint.Advise(item, out cookie);
+                item.m_dwCookie = cookie;
+                item.m_ClickDelegate = d;
+                this.m_aEventSinkHelpers.Add(item);
+            }
+        }
+        
+        public void remove_Click(__JeweledButton_ClickEventHandler d)
+        {
+            lock (this)
+            {
+                int count = this.m_aEventSinkHelpers.Count;
+                for (int i = 0; i < count; i++)
+                {
+                    __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
+                    if ((helper.m_ClickDelegate != null) && helper.m_ClickDelegate.Equals(d))
+                    {
+                        this.m_aEventSinkHelpers.RemoveAt(i);
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                        if (count <= 1)
+                        {
+                            Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                            this.m_ConnectionPoint = null;
+                            this.m_aEventSinkHelpers = null;
+                        }
+                        break;
+                    }
+                }
+            }
+        }
+        
+        public __JeweledButton_EventProvider(object RCW)
+        {
+            this.m_ConnectionPointContainer = (UCOMIConnectionPointContainer) RCW;
+        }
+        
+        public void Dispose()
+        {
+            GC.SuppressFinalize(this);
+        }
+    }
+    
+    [ComImport, ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FControl), Guid("FA8C7812-6E07-4068-9C0F-7BD7B67D7533"), ComSourceInterfaces("JwldButn2b.__JeweledButton\0\0")]
+    public class JeweledButtonClass : _JeweledButton, JeweledButton, __JeweledButton_Event
+    {
+        [DispId(-552), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        public virtual extern void About();
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x6003001e)]
+        public virtual extern void Refresh();
+    }
+    
+    [Guid("FC92B66F-25D1-4A20-9399-D8F84C939F3D")]
+    public enum XBPicturePosition
+    {
+        jbTop,
+        jbLeft,
+        jbRight,
+        jbBottom
+    }
+    
+    [Guid("0B87FFC0-9C0F-460B-8805-D7A126370C7B")]
+    public enum XBPictureSize
+    {
+        a,
+        b,
+        c,
+        DefaultSize
+    }
+    
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), Guid("646EDE2D-D098-4084-B17B-EAE737CB8906")]
+    public interface _JeweledButton
+    {
+        void _VtblGap7_482();
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x6003001e)]
+        void Refresh();
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(-552)]
+        void About();
+    }
+
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), Guid("73986677-994F-44B3-BFDE-07B90FF388EE"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    public interface __JeweledButton
+    {
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(1)]
+        void Click();
+        [DispId(2), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        void KeyDown([In, Out] ref short KeyCode, [In, Out] ref short Shift);
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(3)]
+        void KeyPress([In, Out] ref short KeyAscii);
+        [DispId(4), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        void KeyUp([In, Out] ref short KeyCode, [In, Out] ref short Shift);
+        [DispId(5), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        void MouseDown([In, Out] ref short Button, [In, Out] ref short Shift, [In, Out] ref float X, [In, Out] ref float Y);
+        [DispId(6), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        void MouseMove([In, Out] ref short Button, [In, Out] ref short Shift, [In, Out] ref float X, [In, Out] ref float Y);
+        [DispId(7), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        void MouseUp([In, Out] ref short Button, [In, Out] ref short Shift, [In, Out] ref float X, [In, Out] ref float Y);
+        [DispId(8), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        void MouseIn([In, Out] ref short Shift);
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(9)]
+        void MouseOut([In, Out] ref short Shift);
+    }
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_ClickEventHandler();
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_KeyDownEventHandler([In, Out] ref short KeyCode, [In, Out] ref short Shift);
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_KeyPressEventHandler([In, Out] ref short KeyAscii);
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_KeyUpEventHandler([In, Out] ref short KeyCode, [In, Out] ref short Shift);
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_MouseDownEventHandler([In, Out] ref short Button, [In, Out] ref short Shift, [In, Out] ref float X, [In, Out] ref float Y);
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_MouseInEventHandler([In, Out] ref short Shift);
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_MouseMoveEventHandler([In, Out] ref short Button, [In, Out] ref short Shift, [In, Out] ref float X, [In, Out] ref float Y);
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_MouseOutEventHandler([In, Out] ref short Shift);
+
+    [ComVisible(false)]
+    public delegate void __JeweledButton_MouseUpEventHandler([In, Out] ref short Button, [In, Out] ref short Shift, [In, Out] ref float X, [In, Out] ref float Y);
+}
