@@ -217,7 +217,7 @@ Public Class Form3
                 Dim Vendervar() As Char
                 Dim strlen As Byte = 2
                 ' Cuts a root like "C:\" down to "C:", the key form Win32_LogicalDisk expects.
-                objPC = New ManagementObject("Win32_logicaldisk='" & drive.Substring(0, 2) & "'")
+                objPC = New ManagementObject("Win32_logicaldisk='" & Mid(drive, 1, 2) & "'")
                 objPC.Get()
                 Vendervar = objPC.Properties.Item("volumeserialnumber").Value
                 strResult = Prossser.Substring(0, 8)
