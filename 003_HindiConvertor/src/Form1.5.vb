@@ -1418,7 +1418,7 @@ Partial Public Class Form1
         Me.cmbSource.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmbSource.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmbSource.ItemHeight = 13
-        Me.cmbSource.Items.AddRange(New Object() {"Arial Unicode MS", "Inscript(Yogesh)", "Mangal", "Phoenetic(Shusha)", "Remington(Kruti)"})
+        Me.cmbSource.Items.AddRange(New Object() {"Inscript(Yogesh)", "Mangal", "Phoenetic(Shusha)", "Remington(Kruti)", "Unicode(Arial)"})
         Me.cmbSource.Location = New System.Drawing.Point(35, 9)
         Me.cmbSource.Name = "cmbSource"
         Me.cmbSource.Size = New System.Drawing.Size(95, 21)

@@ -314,6 +314,7 @@ Partial Public Class Form1
         ByVal sender As System.Object, _
         ByVal e As System.EventArgs) Handles btnBslash.Click
 
+        txtUni.SelectedText = btnBslash.Text
     End Sub
 
     Private Sub btnEqual_Click( _

@@ -136,7 +136,7 @@ Partial Public Class Form2
         Me.cmbSource.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmbSource.ForeColor = System.Drawing.SystemColors.ControlText
         Me.cmbSource.ItemHeight = 15
-        Me.cmbSource.Items.AddRange(New Object() {"Arial Unicode MS", "Inscript(Yogesh)", "Mangal", "Phoenetic(Shusha)", "Remington(Kruti)"})
+        Me.cmbSource.Items.AddRange(New Object() {"Inscript(Yogesh)", "Mangal", "Phoenetic(Shusha)", "Remington(Kruti)", "Unicode(Arial)"})
         Me.cmbSource.Location = New System.Drawing.Point(120, 82)
         Me.cmbSource.Name = "cmbSource"
         Me.cmbSource.Size = New System.Drawing.Size(128, 23)
