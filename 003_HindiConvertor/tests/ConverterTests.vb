@@ -43,7 +43,7 @@ Public Class ConverterTests
     <Fact>
     Public Sub ConvertorModeReshapesTheWindowAndMenusAndWriterBringsThemBack()
         Dim frm As Form1 = InConvertorMode()
-        frm.Activate()
+        Activated(frm)
         Assert.Equal({517, 150}, {frm.Height, frm.txtUni.Height})
         Assert.False(frm.mnuFormat.Visible Or frm.mnuUniConW.Enabled Or frm.mnuUniConKeyB.Enabled)
         Assert.True(frm.mnuUniConC.Enabled And frm.mnuUniConvert.Enabled)

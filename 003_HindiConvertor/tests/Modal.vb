@@ -63,6 +63,16 @@ Friend Module Modal
         Return frm
     End Function
 
+    ''' <summary>Activates the form as a click on it would, and waits until the window manager has.</summary>
+    Friend Sub Activated(ByVal frm As Form)
+        frm.Activate()
+        Dim waited As Integer = 0
+        While Form.ActiveForm IsNot frm AndAlso waited < 100
+            Application.DoEvents()
+            Threading.Thread.Sleep(50) : waited += 1
+        End While
+    End Sub
+
     ''' <summary>Clicks a toolbar button, as the mouse would, through the toolbar's own event.</summary>
     Friend Sub ClickTool(ByVal frm As Form1, ByVal button As ToolBarButton)
         GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.ToolBar1, {New ToolBarButtonClickEventArgs(button)})

@@ -31,7 +31,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub SaveChangesWritesTheChoicesAndForm1AppliesThemNowAndAtTheNextLoad()
         Dim frm As Form1 = Opened()
-        frm.Activate()
+        Activated(frm)
         Dim choose As Action(Of Form) =
             Sub(box)
                 Dim settings As Form2 = DirectCast(box, Form2)

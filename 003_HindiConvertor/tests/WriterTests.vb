@@ -61,7 +61,7 @@ Public Class WriterTests
     <Fact>
     Public Sub KeyBoardMenuHidesAndShowsTheKeyboard()
         Dim frm As Form1 = Opened()
-        frm.Activate()
+        Activated(frm)
         frm.mnuUniConKeyB.PerformClick()
         Assert.Equal(502, frm.Height)
         Assert.False(frm.mnuUniConKeyB.Checked)
