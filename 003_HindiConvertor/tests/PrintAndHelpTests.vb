@@ -7,8 +7,7 @@ Public Class PrintAndHelpTests
     <Fact>
     Public Sub PrintFillsPageAfterPageAndEachPrintStartsAtTheFirstCharacter()
         Module1.flag = True
-        Dim frm As New Form1
-        frm.Show()
+        Dim frm As Form1 = Opened()
         Module1.flag = False
         frm.txtUni.Text = String.Join(vbCrLf, Enumerable.Range(1, 150).Select(Function(n) "line " & n))
         Dim preview As New PreviewPrintController
@@ -28,8 +27,7 @@ Public Class PrintAndHelpTests
         File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$PWD/$1"" > " & viewed & vbLf)
         Process.Start("chmod", "+x " & viewer).WaitForExit()
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
-        Dim frm As New Form1
-        frm.Show()
+        Dim frm As Form1 = Opened()
         frm.mnuHelp.PerformClick()
         Dim waited As Integer = 0
         While New FileInfo(viewed).Length = 0 AndAlso waited < 100
