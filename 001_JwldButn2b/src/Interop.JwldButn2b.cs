@@ -108,7 +108,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -149,7 +149,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -190,7 +190,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -231,7 +231,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -272,7 +272,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -313,7 +313,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -354,7 +354,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -395,7 +395,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -436,7 +436,7 @@ namespace JwldButn2b
         {
             lock (this)
             {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = this.m_aEventSinkHelpers?.Count ?? 0;
                 for (int i = 0; i < count; i++)
                 {
                     __JeweledButton_SinkHelper helper = (__JeweledButton_SinkHelper) this.m_aEventSinkHelpers[i];
@@ -463,6 +463,19 @@ namespace JwldButn2b
         
         public void Dispose()
         {
+            lock (this)
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (__JeweledButton_SinkHelper helper in this.m_aEventSinkHelpers)
+                    {
+                        this.m_ConnectionPoint.Unadvise(helper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
             GC.SuppressFinalize(this);
         }
     }

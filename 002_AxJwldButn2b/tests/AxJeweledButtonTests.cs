@@ -56,4 +56,11 @@ public class AxJeweledButtonTests
         sink.KeyPress(ref key);
         Assert.Equal((1, 13), (clicks, (int)key));
     }
+
+    [Fact]
+    public void EventProviderRemovingAHandlerThatWasNeverAddedDoesNothing()
+    {
+        var provider = new JwldButn2b.__JeweledButton_EventProvider(null);
+        provider.remove_Click(() => { });
+    }
 }
