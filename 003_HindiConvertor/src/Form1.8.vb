@@ -89,8 +89,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub btnCaps_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaps.Click
-        ' sts 0 means unshifted and 1 means shifted. The same field is also read and written by
-        ' cmbMode_SelectedIndexChanged.
+        ' sts 0 means unshifted and 1 means shifted.
         If sts = 0 Then
             fnCapsOn()
             ' DarkRed on the caps button matches the shifted key captions, and DarkBlue matches
@@ -142,10 +141,10 @@ Partial Public Class Form1
         ' The extension chosen here does not change what is written: Text is written as UTF-8 in
         ' every case.
         SaveFileDialog1.Filter = "RichText|*.rtf|TextFile|*.txt"
-        SaveFileDialog1.ShowDialog()
+        ' A cancelled dialog keeps the last FileName, so nothing is written and filepath stays.
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         filepath = SaveFileDialog1.FileName
-        ' A cancelled dialog leaves FileName empty, so the path goes back to the "New" marker and
-        ' nothing is written.
+        ' An empty FileName sends the path back to the "New" marker and nothing is written.
         If filepath.Length = 0 Then filepath = "New" : Exit Sub
         If SaveFileDialog1.FileName <> "" Then
             ' flag is the StreamWriter append argument. Every caller passes False, which
@@ -174,7 +173,7 @@ Partial Public Class Form1
     End Sub
     Public Sub openfile()
         OpenFileDialog1.Filter = "RichText|*.rtf|Text File|*.txt"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName <> "" Then
             Dim msg As MsgBoxResult = _
                                             MsgBox("Do you want save this file", MsgBoxStyle.YesNo, "Save changes")
@@ -236,15 +235,15 @@ Partial Public Class Form1
             mnuUniConC.Enabled = True
             mnuUniConW.Enabled = False
             mnuUniConvert.Enabled = True
-            ' sts guards the resize so that switching to the same mode twice does not shrink the
-            ' form again.
-            If sts = 0 Then
+            ' ModeValue guards the resize so that switching to the same mode twice does not shrink
+            ' the form again.
+            If Not ModeValue Then
 
                 mnuUniConKeyB.Checked = False
                 Me.Height = 517
                 ProgressBar1.Location = New Point(130, 445)
                 lblNote.Text = "Press Ctrl+k for Keyboard Layout"
-                sts = 1
+                ModeValue = True
             End If
             mnuFormat.Visible = False
             txtUni1.Focus()
@@ -255,14 +254,14 @@ Partial Public Class Form1
             mnuUniConW.Enabled = True
             mnuFileOpen.Text = "Open"
             mnuUniConvert.Enabled = False
-            If sts = 1 Then
+            If ModeValue Then
                 mnuUniConKeyB.Checked = True
                 ' Form.ActiveForm resizes whichever form is active at the time, not necessarily
                 ' this one.
                 Form.ActiveForm.Height = 679
                 ProgressBar1.Location = New Point(130, 607)
                 txtUni.Focus()
-                sts = 0
+                ModeValue = False
             End If
             mnuFormat.Visible = True
         End If
@@ -398,28 +397,28 @@ Partial Public Class Form1
         txtUni.TextAlign = HorizontalAlignment.Right
     End Sub
     Private Sub mnuFormatSize12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatSize12.Click
-        Me.txtUni.Font = New Font(Me.Font.SizeInPoints, 12)
+        Me.txtUni.Font = New Font(Me.txtUni.Font.FontFamily, 12)
     End Sub
     Private Sub mnuFormatSize14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatSize14.Click
-        Me.txtUni.Font = New Font(Me.Font.SizeInPoints, 14)
+        Me.txtUni.Font = New Font(Me.txtUni.Font.FontFamily, 14)
     End Sub
     Private Sub mnuFormatSize18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatSize18.Click
-        Me.txtUni.Font = New Font(Me.Font.SizeInPoints, 18)
+        Me.txtUni.Font = New Font(Me.txtUni.Font.FontFamily, 18)
     End Sub
     Private Sub mnuFormatSize20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatSize20.Click
-        Me.txtUni.Font = New Font(Me.Font.SizeInPoints, 20)
+        Me.txtUni.Font = New Font(Me.txtUni.Font.FontFamily, 20)
     End Sub
     Private Sub mnuFormatSize26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatSize26.Click
-        Me.txtUni.Font = New Font(Me.Font.SizeInPoints, 26)
+        Me.txtUni.Font = New Font(Me.txtUni.Font.FontFamily, 26)
     End Sub
     Private Sub mnuFormatSize30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatSize30.Click
-        Me.txtUni.Font = New Font(Me.Font.SizeInPoints, 30)
+        Me.txtUni.Font = New Font(Me.txtUni.Font.FontFamily, 30)
     End Sub
     Private Sub mnuFormatSize54_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatSize54.Click
-        Me.txtUni.Font = New Font(Me.Font.SizeInPoints, 54)
+        Me.txtUni.Font = New Font(Me.txtUni.Font.FontFamily, 54)
     End Sub
     Private Sub mnuFormatSize100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatSize100.Click
-        Me.txtUni.Font = New Font(Me.Font.SizeInPoints, 100)
+        Me.txtUni.Font = New Font(Me.txtUni.Font.FontFamily, 100)
     End Sub
 #End Region
 #Region " OnScreen Keyboard Event Section "

@@ -52,6 +52,9 @@ Public Class ConverterTests
         Assert.Equal({679, 328}, {frm.Height, frm.txtUni.Height})
         Assert.True(frm.mnuFormat.Visible And frm.mnuUniConW.Enabled And frm.mnuUniConKeyB.Enabled)
         Assert.False(frm.mnuUniConC.Enabled Or frm.mnuUniConvert.Enabled)
+        frm.btnCaps.PerformClick()
+        frm.cmbMode.SelectedItem = "Convertor"
+        Assert.Equal(517, frm.Height)
         frm.Hide()
     End Sub
 

@@ -37,12 +37,13 @@ Public Class EditFormatTests
         Assert.Equal(HorizontalAlignment.Center, frm.txtUni.TextAlign)
         frm.mnuFormatAlignR.PerformClick()
         Assert.Equal(HorizontalAlignment.Right, frm.txtUni.TextAlign)
-        frm.mnuFormatSize54.PerformClick()
-        Assert.Equal(54, frm.txtUni.Font.SizeInPoints)
         frm.FontDialog1.Font = New Font("Lohit Devanagari", 16)
         Answering(AddressOf frm.mnuFormatFonts.PerformClick, "OK")
         Assert.Equal("Lohit Devanagari", frm.txtUni.Font.Name)
         Assert.Equal(16, frm.txtUni.Font.SizeInPoints)
+        frm.mnuFormatSize54.PerformClick()
+        Assert.Equal(54, frm.txtUni.Font.SizeInPoints)
+        Assert.Equal("Lohit Devanagari", frm.txtUni.Font.Name)
         frm.Hide()
     End Sub
 End Class

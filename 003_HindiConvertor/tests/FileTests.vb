@@ -40,6 +40,9 @@ Public Class FileTests
         Answering(Sub() ClickTool(frm, frm.tlbOpen), Typing(file, "Open"), "No")
         Assert.Equal("कमल" & vbCrLf & "dey", frm.txtUni1.Text)
         Assert.Equal("", frm.txtUni.Text)
+        frm.txtUni1.Text = "edited"
+        Answering(AddressOf frm.mnuFileOpen.PerformClick, "Cancel", "No")
+        Assert.Equal("edited", frm.txtUni1.Text)
         frm.Hide()
     End Sub
 
@@ -57,6 +60,9 @@ Public Class FileTests
         Assert.Equal("किस", IO.File.ReadAllText(file, Encoding.UTF8))
         frm.txtUni.Text = "नमक"
         Answering(Sub() ClickTool(frm, frm.tlbSave), "Yes", "OK")
+        Assert.Equal("नमक", IO.File.ReadAllText(file, Encoding.UTF8))
+        frm.txtUni.Text = "कलम"
+        Answering(AddressOf frm.mnuFileSaveAs.PerformClick, "Cancel", "OK")
         Assert.Equal("नमक", IO.File.ReadAllText(file, Encoding.UTF8))
         frm.Hide()
     End Sub
