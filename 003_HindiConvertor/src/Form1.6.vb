@@ -135,6 +135,7 @@ Partial Public Class Form1
             End If
             Me.sbStatusBar.Panels(0).Text = "Status: Idle"
         End If
+        ProgressBar1.Visible = False
         txtUni.Enabled = True
     End Sub
     ''' <summary>

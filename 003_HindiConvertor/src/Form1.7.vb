@@ -65,28 +65,28 @@ Partial Public Class Form1
             For n = 0 To UBound(strNum)
                 btnNum(n).Text = strNum(n)
                 btnNum(n).ForeColor = Color.DarkBlue
-                btnNum(n).Font = New Font(Me.Font.SizeInPoints, 11)
+                btnNum(n).Font = New Font(Me.Font.FontFamily, 11)
 
             Next
 
             For r1 = 0 To UBound(strAlphaR1)
                 btnAlphaR1(r1).Text = strAlphaR1(r1)
                 btnAlphaR1(r1).ForeColor = Color.DarkBlue
-                btnAlphaR1(r1).Font = New Font(Me.Font.SizeInPoints, 11)
+                btnAlphaR1(r1).Font = New Font(Me.Font.FontFamily, 11)
 
             Next
 
             For r2 = 0 To UBound(strAlphaR2)
                 btnAlphaR2(r2).Text = strAlphaR2(r2)
                 btnAlphaR2(r2).ForeColor = Color.DarkBlue
-                btnAlphaR2(r2).Font = New Font(Me.Font.SizeInPoints, 11)
+                btnAlphaR2(r2).Font = New Font(Me.Font.FontFamily, 11)
 
             Next
 
             For r3 = 0 To UBound(strAlphaR3)
                 btnAlphaR3(r3).Text = strAlphaR3(r3)
                 btnAlphaR3(r3).ForeColor = Color.DarkBlue
-                btnAlphaR3(r3).Font = New Font(Me.Font.SizeInPoints, 11)
+                btnAlphaR3(r3).Font = New Font(Me.Font.FontFamily, 11)
             Next
 
         End If

@@ -69,22 +69,22 @@ Partial Public Class Form1
             For n = 0 To UBound(strNumS)
                 btnNum(n).Text = strNumS(n)
                 btnNum(n).ForeColor = Color.DarkRed
-                btnNum(n).Font = New Font(Font.SizeInPoints, 11)
+                btnNum(n).Font = New Font(Font.FontFamily, 11)
             Next n
             For r1 = 0 To UBound(strAlphaSR1)
                 btnAlphaR1(r1).Text = strAlphaSR1(r1)
                 btnAlphaR1(r1).ForeColor = Color.DarkRed
-                btnAlphaR1(r1).Font = New Font(Font.SizeInPoints, 11)
+                btnAlphaR1(r1).Font = New Font(Font.FontFamily, 11)
             Next r1
             For r2 = 0 To UBound(strAlphaSR2)
                 btnAlphaR2(r2).Text = strAlphaSR2(r2)
                 btnAlphaR2(r2).ForeColor = Color.DarkRed
-                btnAlphaR2(r2).Font = New Font(Font.SizeInPoints, 11)
+                btnAlphaR2(r2).Font = New Font(Font.FontFamily, 11)
             Next r2
             For r3 = 0 To UBound(strAlphaR3)
                 btnAlphaR3(r3).Text = strAlphaSR3(r3)
                 btnAlphaR3(r3).ForeColor = Color.DarkRed
-                btnAlphaR3(r3).Font = New Font(Font.SizeInPoints, 11)
+                btnAlphaR3(r3).Font = New Font(Font.FontFamily, 11)
             Next r3
         End If
     End Sub
@@ -100,22 +100,22 @@ Partial Public Class Form1
                 For n = 0 To UBound(strNum)
                     btnNum(n).Text = strNum(n)
                     btnNum(n).ForeColor = Color.DarkBlue
-                    btnNum(n).Font = New Font(Font.SizeInPoints, 11)
+                    btnNum(n).Font = New Font(Font.FontFamily, 11)
                 Next n
                 For r1 = 0 To UBound(strAlphaR1)
                     btnAlphaR1(r1).Text = strAlphaR1(r1)
                     btnAlphaR1(r1).ForeColor = Color.DarkBlue
-                    btnAlphaR1(r1).Font = New Font(Font.SizeInPoints, 11)
+                    btnAlphaR1(r1).Font = New Font(Font.FontFamily, 11)
                 Next r1
                 For r2 = 0 To UBound(strAlphaR2)
                     btnAlphaR2(r2).Text = strAlphaR2(r2)
                     btnAlphaR2(r2).ForeColor = Color.DarkBlue
-                    btnAlphaR2(r2).Font = New Font(Font.SizeInPoints, 11)
+                    btnAlphaR2(r2).Font = New Font(Font.FontFamily, 11)
                 Next r2
                 For r3 = 0 To UBound(strAlphaR3)
                     btnAlphaR3(r3).Text = strAlphaR3(r3)
                     btnAlphaR3(r3).ForeColor = Color.DarkBlue
-                    btnAlphaR3(r3).Font = New Font(Font.SizeInPoints, 11)
+                    btnAlphaR3(r3).Font = New Font(Font.FontFamily, 11)
                 Next r3
             End If
             btnCaps.BackColor = Color.DarkBlue : btnCaps.ForeColor = Color.White : sts = 0
@@ -288,7 +288,7 @@ Partial Public Class Form1
     Private Sub mnuUniCunKA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUniCunKA.Click
         cmbDestination.Text = "Unicode(Arial)" : cmbSource.Text = "Remington(Kruti)"
         txtUni1.Font = New Font("Kruti Dev 016", 20, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
-        txtUni.Font = New Font("Arial Unicode MS", 9, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+        txtUni.Font = New Font("Arial Unicode MS", 20, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
     End Sub
     Private Sub mnuUniConKeyB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuUniConKeyB.Click
         If mnuUniConKeyB.Checked = True Then
@@ -481,6 +481,7 @@ Partial Public Class Form1
         Catch Ex As Exception
 
         Finally
+            If HLM IsNot Nothing Then HLM.Close()
             HLM = Nothing
         End Try
         If cmbMode.Items(cmbMode.SelectedIndex) = "Convertor" Then

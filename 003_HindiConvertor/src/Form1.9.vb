@@ -464,6 +464,7 @@ Partial Public Class Form1
             ' text instead of where this one ended.
             charsPrinted = 0
         End If
+        font.Dispose() : format.Dispose()
 
     End Sub
 
@@ -530,10 +531,9 @@ Partial Public Class Form1
     ByVal e As System.EventArgs) Handles mnuFormatFonts.Click
 
 
-        ' The ShowDialog result is not checked, so the dialog's current Font is applied on both OK
-        ' and Cancel.
-        FontDialog1.ShowDialog()
-        txtUni.Font = FontDialog1.Font
+        ' The chosen Font is applied on OK only; Cancel leaves the text box's font as it is.
+        Dim result As DialogResult = FontDialog1.ShowDialog()
+        If result = DialogResult.OK Then txtUni.Font = FontDialog1.Font
 
         ' ShowApply is set after the dialog has been shown, so it takes effect from the next time
         ' the dialog opens.

@@ -47,6 +47,8 @@ Partial Public Class Form2
         Catch ex As Exception
             MessageBox.Show("Some Exception Occure", "Exception", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            RegistryKey.Close()
+            If CurrentConfig IsNot Nothing Then CurrentConfig.Close()
             RegistryKey = Nothing
             CurrentConfig = Nothing
             ' This runs in Finally, so the dialog closes even after a failed write.
