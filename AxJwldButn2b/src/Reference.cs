@@ -17,8 +17,7 @@ namespace AxJwldButn2b{
 
 	public AxJeweledButton() : base("fa8c7812-6e07-4068-9c0f-7bd7b67d7533")
 {
-		AboutBoxDelegate handler = new AboutBoxDelegate(this.About);
-		this.SetAboutBoxDelegate(handler);
+		this.SetAboutBoxDelegate(new AboutBoxDelegate(this.About));
 
 }
 

@@ -20,34 +20,34 @@ namespace JwldButn2b
         public __JeweledButton_ClickEventHandler m_ClickDelegate;
         public int m_dwCookie;
         
-        public void MouseOut(ref short d) => 
-            this.m_MouseOutDelegate?.Invoke(ref d);
+        public void MouseOut(ref short shift) => 
+            this.m_MouseOutDelegate?.Invoke(ref shift);
 
-        public void MouseIn(ref short d) => 
-            this.m_MouseInDelegate?.Invoke(ref d);
+        public void MouseIn(ref short shift) => 
+            this.m_MouseInDelegate?.Invoke(ref shift);
 
-        public void MouseUp(ref short d, ref short e, ref float f, ref float g) => 
-            this.m_MouseUpDelegate?.Invoke(ref d, ref e, ref f, ref g);
+        public void MouseUp(ref short button, ref short shift, ref float x, ref float y) => 
+            this.m_MouseUpDelegate?.Invoke(ref button, ref shift, ref x, ref y);
 
-        public void MouseMove(ref short d, ref short e, ref float f, ref float g) => 
-            this.m_MouseMoveDelegate?.Invoke(ref d, ref e, ref f, ref g);
+        public void MouseMove(ref short button, ref short shift, ref float x, ref float y) => 
+            this.m_MouseMoveDelegate?.Invoke(ref button, ref shift, ref x, ref y);
 
-        public void MouseDown(ref short d, ref short e, ref float f, ref float g) => 
-            this.m_MouseDownDelegate?.Invoke(ref d, ref e, ref f, ref g);
+        public void MouseDown(ref short button, ref short shift, ref float x, ref float y) => 
+            this.m_MouseDownDelegate?.Invoke(ref button, ref shift, ref x, ref y);
 
-        public void KeyUp(ref short d, ref short e)
+        public void KeyUp(ref short keyCode, ref short shift)
         {
-            this.m_KeyUpDelegate?.Invoke(ref d, ref e);
+            this.m_KeyUpDelegate?.Invoke(ref keyCode, ref shift);
         }
 
-        public void KeyPress(ref short d)
+        public void KeyPress(ref short keyAscii)
         {
-            this.m_KeyPressDelegate?.Invoke(ref d);
+            this.m_KeyPressDelegate?.Invoke(ref keyAscii);
         }
 
-        public void KeyDown(ref short d, ref short e)
+        public void KeyDown(ref short keyCode, ref short shift)
         {
-            this.m_KeyDownDelegate?.Invoke(ref d, ref e);
+            this.m_KeyDownDelegate?.Invoke(ref keyCode, ref shift);
         }
 
         public void Click()
@@ -80,10 +80,8 @@ namespace JwldButn2b
         // Methods
         private void Init()
         {
-            UCOMIConnectionPoint ppCP;
-            Guid riid = new Guid(new byte[] { 0x77, 0x66, 0x98, 0x73, 0x4f, 0x99, 0xb3, 0x44, 0xbf, 0xde, 7, 0xb9, 15, 0xf3, 0x88, 0xee });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out ppCP);
-            this.m_ConnectionPoint = (UCOMIConnectionPoint)ppCP;
+            Guid riid = typeof(__JeweledButton).GUID;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new ArrayList();
         }
         
@@ -96,9 +94,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_MouseOutDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
@@ -137,9 +133,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_MouseInDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
@@ -178,9 +172,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_MouseUpDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
@@ -219,9 +211,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_MouseMoveDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
@@ -260,9 +250,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_MouseDownDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
@@ -301,9 +289,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_KeyUpDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
@@ -342,9 +328,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_KeyPressDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
@@ -383,9 +367,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_KeyDownDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
@@ -424,9 +406,7 @@ namespace JwldButn2b
                     this.Init();
                 }
                 __JeweledButton_SinkHelper item = new __JeweledButton_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(item, out cookie);
-                item.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(item, out item.m_dwCookie);
                 item.m_ClickDelegate = d;
                 this.m_aEventSinkHelpers.Add(item);
             }
