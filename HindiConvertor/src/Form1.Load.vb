@@ -30,11 +30,11 @@ Partial Public Class Form1
         ' This table and strShushaArial both hold 103 entries, and the two line up by index.
         strShushaUniC = New String(102) {" ", "a", "i", "I", "Ý", "Ü", "O", "o", "u", "U", "e", "y", "Y", "x", "W", "V", "v", "T", "t", "s", "S", "r", "R", "q", "Q", "p", "P", "m", "l", "j", "A", "k", "K", "D", "d", "^", "]", "[", "@", "%", "$", "#", "-", "\", "?", "/", ".", "C", "c", "b", "B", "h", "G", "g", "f", "F", "N", "Z", "z", "º", "Ñ", "n", "M", "L", "Ì", "E", "Ë", "Ê", "É", "Ð", "Æ", "Â", "À", "Á", "9", "8", "7", "6", "5", "4", """", "³", "3", "2", vbCr, "¹", "1", "0", ">", "M", "<", "´", "~", "}", "`", "_", ",", ")", "&", "'", "'", "J", vbTab}
         strShushaArial = New String(102) {" ", "ा", ChrW(&H200B) & "ि", "ी", "ौ", "ो", "ै", "े", "ु", "ू", "ए", "य्", "ष्", "क्ष्", "द्व", "द्य", "व्", "ट", "त", "स्", "श्", "र", "ृ", "थ्", "ध्", "प", "प्", "म्", "ल्", "ज्", "अ", "क", "ख", "ड", "द", "ॅ", "उ", "इ", "क्", "त्", "रू", "ख्", ChrW(&H200D) & "र्", "्", "ऋ", "्र", "।", "छ", "च्", "ब्", "भ्", "ह", "घ्", "ग्", "फ", "फ्", "ण्", "ढ", "ठ", ".", "!", "न्", "ं", "ळ", "कृ", "श्र्", "क्र", ",", "रु", "ँ", "?", ";", "/", ":", "9", "8", "7", "6", "5", "4", "ष्", "(", "3", "2", vbCrLf, "–", "1", "0", "क्त", "ड", "त्त्", ")", "त्र", "ऊ", "्र", "द्द", "़", "द्ध", "ज्ञ", "‘", "’", "झ्", vbTab}
-        ' These limits store the table lengths as text: both are "130", because strArialUnicodeMS
+        ' These limits hold the table lengths: both are 130, because strArialUnicodeMS
         ' and strKrutiUniC are the same size. They stay equal only while those two tables keep the
         ' same length.
-        uLimitKrutiUni = strArialUnicodeMS.Length.ToString
-        uLimitArialUni = strKrutiUniC.Length.ToString
+        uLimitKrutiUni = strArialUnicodeMS.Length
+        uLimitArialUni = strKrutiUniC.Length
         txtUni.Text = "  "
         ' Moves the caret past the two seeded spaces, to position 2.
         txtUni.SelectionStart = Len(txtUni.Text)

@@ -5,7 +5,6 @@ Imports System.Drawing.Printing
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
     Dim tim As Integer
-    Dim txt As String
     ''' <summary>
     ''' Integer fields already start at 0, so this initializer only makes the starting value
     ''' visible.
