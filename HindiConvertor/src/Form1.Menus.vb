@@ -49,11 +49,10 @@ Partial Public Class Form1
                         save(filepath, False)
                     End If
                 End If
-                ' View Keyboard form 
-            Case 22 'Keyboard preview
-                Dim ObjKey As Form2 = New Form2
-                ObjKey.ShowDialog()
-                ObjKey.Dispose()
+            Case 22 'Configure
+                Dim frmSettings As Form2 = New Form2
+                frmSettings.ShowDialog()
+                frmSettings.Dispose()
                 ' Settings are read back from the registry after the modal dialog is closed and
                 ' disposed, so the combo boxes show whatever is stored at that point.
                 Call Get_Settings()
@@ -89,12 +88,12 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub btnCaps_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaps.Click
-        ' sts 0 means unshifted and 1 means shifted.
-        If sts = 0 Then
+        ' capsState 0 means unshifted and 1 means shifted.
+        If capsState = 0 Then
             fnCapsOn()
             ' DarkRed on the caps button matches the shifted key captions, and DarkBlue matches
             ' the normal ones.
-            btnCaps.BackColor = Color.DarkRed : btnCaps.ForeColor = Color.White : sts = 1
+            btnCaps.BackColor = Color.DarkRed : btnCaps.ForeColor = Color.White : capsState = 1
         Else
             If cmbKeyboard.Text = "Phoenetic" Then
                 For n = 0 To UBound(strNum)
@@ -118,7 +117,7 @@ Partial Public Class Form1
                     btnAlphaR3(r3).Font = New Font(Font.FontFamily, 11)
                 Next r3
             End If
-            btnCaps.BackColor = Color.DarkBlue : btnCaps.ForeColor = Color.White : sts = 0
+            btnCaps.BackColor = Color.DarkBlue : btnCaps.ForeColor = Color.White : capsState = 0
         End If
     End Sub
 #End Region
@@ -137,7 +136,7 @@ Partial Public Class Form1
             End If
         End If
     End Sub
-    Public Sub save(ByVal flag As Boolean)
+    Public Sub save(ByVal append As Boolean)
         ' The extension chosen here does not change what is written: Text is written as UTF-8 in
         ' every case.
         SaveFileDialog1.Filter = "RichText|*.rtf|TextFile|*.txt"
@@ -147,9 +146,9 @@ Partial Public Class Form1
         ' An empty FileName sends the path back to the "New" marker and nothing is written.
         If filepath.Length = 0 Then filepath = "New" : Exit Sub
         If SaveFileDialog1.FileName <> "" Then
-            ' flag is the StreamWriter append argument. Every caller passes False, which
+            ' append is the StreamWriter argument of that name. Every caller passes False, which
             ' overwrites the file.
-            Dim w As StreamWriter = New StreamWriter(SaveFileDialog1.FileName, flag, System.Text.Encoding.UTF8)
+            Dim w As StreamWriter = New StreamWriter(SaveFileDialog1.FileName, append, System.Text.Encoding.UTF8)
             w.Write(Me.txtUni.Text)
             Me.Text = "UniCon : " & SaveFileDialog1.FileName
             w.Close()
@@ -158,10 +157,10 @@ Partial Public Class Form1
             MessageBox.Show("file couldn't saved", "Save File", MessageBoxButtons.OK)
         End If
     End Sub
-    Public Sub save(ByVal filepath As String, ByVal flag As Boolean)
+    Public Sub save(ByVal filepath As String, ByVal append As Boolean)
         ' This overload uses the StreamWriter default encoding, UTF-8 with no byte-order mark. The
         ' filepath parameter hides the field of the same name.
-        Dim w As StreamWriter = New StreamWriter(filepath, flag)
+        Dim w As StreamWriter = New StreamWriter(filepath, append)
         w.Write(Me.txtUni.Text)
         MessageBox.Show("File has been save", "Save File", MessageBoxButtons.OK)
         w.Close()
@@ -318,10 +317,10 @@ Partial Public Class Form1
         txtUni.Font = New Font("Arial Unicode MS", 20, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        tim = tim + 1
+        noteIndex = noteIndex + 1
         ' The index wraps to 0 after the last note, so the notes cycle endlessly.
-        If tim > UBound(strNote) Then tim = 0
-        lblNote.Text = strNote(tim)
+        If noteIndex > UBound(strNote) Then noteIndex = 0
+        lblNote.Text = strNote(noteIndex)
     End Sub
     Private Sub txtUni1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUni1.TextChanged
         ' Lines are counted as the number of carriage returns plus one. For example, "a" CR "b" CR
@@ -334,29 +333,29 @@ Partial Public Class Form1
             lines = lines + 1
             strText = Mid(strText, InStr(strText, vbCr) + 1)
         Loop
-        Dim SpaceCount, Words, flag As Integer
+        Dim charIndex, Words, separatorRun As Integer
         ' word count
         Dim strWords As String = Trim(Me.txtUni1.Text)
         ' Empty text starts at -1 so that the final +1 reports 0 words.
         If strWords = "" Then Words = -1
-        For SpaceCount = 1 To Len(strWords)
-            If Asc(Mid(strWords, SpaceCount, 1)) = 13 Then
-                ' flag counts a run of separators. A word is added only on the first separator of
+        For charIndex = 1 To Len(strWords)
+            If Asc(Mid(strWords, charIndex, 1)) = 13 Then
+                ' separatorRun counts a run of separators. A word is added only on the first separator of
                 ' the run, so "ab  cd" adds 1 at the first space, nothing at the second, and the
                 ' final +1 gives 2.
-                If Mid(strWords, SpaceCount, 1) = vbCr Then flag = flag + 1
-                If flag = 1 Then Words = Words + 1
+                If Mid(strWords, charIndex, 1) = vbCr Then separatorRun = separatorRun + 1
+                If separatorRun = 1 Then Words = Words + 1
                 ' This skips the character after the carriage return, which is the line feed of a
                 ' CR LF pair.
-                SpaceCount = SpaceCount + 1
+                charIndex = charIndex + 1
             Else
                 'word count  generator
-                If Mid(strWords, SpaceCount, 1) <> " " Then flag = 0
-                If Mid(strWords, SpaceCount, 1) = " " Then flag = flag + 1
-                If flag = 1 Then Words = Words + 1
+                If Mid(strWords, charIndex, 1) <> " " Then separatorRun = 0
+                If Mid(strWords, charIndex, 1) = " " Then separatorRun = separatorRun + 1
+                If separatorRun = 1 Then Words = Words + 1
             End If
 
-        Next SpaceCount
+        Next charIndex
         ' The +1 counts the last word, because trimmed text never ends in a separator.
         Words = Words + 1 : sbStatusBar.Panels(2).Text = "W:" & Words
         sbStatusBar.Panels(3).Text = "L:" & lines

@@ -4,12 +4,12 @@ Imports System.Management
 Imports System.Drawing.Printing
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
-    Dim tim As Integer
+    Dim noteIndex As Integer
     ''' <summary>
     ''' Integer fields already start at 0, so this initializer only makes the starting value
     ''' visible.
     ''' </summary>
-    Dim sts As Integer = 0
+    Dim capsState As Integer = 0
     Dim n As Integer
     Dim r1 As Integer
     Dim r2 As Integer
