@@ -407,8 +407,8 @@ Partial Public Class Form1
         Dim font As New Font("Arial", 12)
         Dim charFitted As Integer
         Dim linesFilled As Integer
-        'characters that can fit on the page:
-        Dim charactersOnPage As Integer
+        'lines that can fit on the page:
+        Dim linesOnPage As Integer
         Dim tmp As Integer
         ' DrawString clips to this rectangle, so text stays inside the margins.
         Dim boundingRectangle As RectangleF
@@ -433,7 +433,7 @@ Partial Public Class Form1
                 pageWidth = tmp
             End If
             'How many lines of Arial 12-point can fit in the page's height?
-            charactersOnPage = CInt(pageHeight / font.Height)
+            linesOnPage = CInt(pageHeight / font.Height)
             'Create a bounding rectangle for the drawing area:
             boundingRectangle = New RectangleF(x, y, pageWidth, pageHeight)
             'Create a string format object.
